@@ -57,14 +57,14 @@ Public Class FormUrlSnapshot
 
         Try
             ' Ricerca corrispondenze per tutti i controlli figli
-            MyTranslationManager.DebugTranslate(Me)
+            My.Languages.DebugTranslate(Me)
         Catch : End Try
 
-        LblMessage.Text = MyTranslationManager.tr("Inserisci un indirizzo HTTP valido.") & vbCrLf & MyTranslationManager.tr("Puoi consultare le specifiche della tua videocamera per ottenere un link corretto.")
-        Label1.Text = MyTranslationManager.tr("Inserisci qui il link completo per l'acquisizione delle immagini dalla tua videocamera")
-        LblTitle.Text = MyTranslationManager.tr("Acquisizione istantanee")
-        BtnCancel.Text = MyTranslationManager.tr("Annulla")
-        BtnOk.Text = MyTranslationManager.tr("OK")
+        LblMessage.Text = tr("Inserisci un indirizzo HTTP valido.") & vbCrLf & tr("Puoi consultare le specifiche della tua videocamera per ottenere un link corretto.")
+        Label1.Text = tr("Inserisci qui il link completo per l'acquisizione delle immagini dalla tua videocamera")
+        LblTitle.Text = tr("Acquisizione istantanee")
+        BtnCancel.Text = tr("Annulla")
+        BtnOk.Text = tr("OK")
 
     End Sub
 

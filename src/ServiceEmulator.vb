@@ -1,0 +1,8 @@
+Public Class ServiceEmulator
+
+    Public Sub New()
+        InitializeComponent()
+        My.Languages.DebugTranslate(Me)
+    End Sub
+
+End Class
