@@ -327,6 +327,9 @@ Public Class FormMain
         Dim newDevice As DataRowView
         Try
             newDevice = DevicesBindingSource.AddNew
+            ' Mono's BindingSource.AddNew leaves Position where it was; the new row must be current
+            ' for EndEdit to commit it, as it is on .NET.
+            DevicesBindingSource.Position = DevicesBindingSource.IndexOf(newDevice)
             newDevice("Name") = frm.TxbName.Text.TrimStart(" "c).TrimEnd(" "c)
             newDevice("IP") = frm.DeviceIP
             newDevice("UM") = frm.CmbUM.SelectedIndex

@@ -4,15 +4,15 @@
 Friend Module Dialogs
 
     ''' <summary>
-    ''' Runs action; the first visible window of type T that opens meanwhile is handed to answer.
+    ''' Runs action; the first visible window that matches and opens meanwhile is handed to answer.
     ''' </summary>
-    Friend Sub Answer(Of T As Form)(ByVal answer As Action(Of T), ByVal action As Action)
+    Private Sub WhenOpen(ByVal match As Func(Of Form, Boolean), ByVal answer As Action(Of Form), ByVal action As Action)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
-                                       If TypeOf open Is T AndAlso open.Visible Then
+                                       If open.Visible AndAlso match(open) Then
                                            timer.Stop()
-                                           answer(CType(open, T))
+                                           answer(open)
                                            Exit For
                                        End If
                                    Next
@@ -24,5 +24,23 @@ Friend Module Dialogs
             timer.Dispose()
         End Try
     End Sub
+
+    Friend Sub Answer(Of T As Form)(ByVal answer As Action(Of T), ByVal action As Action)
+        WhenOpen(Function(open) TypeOf open Is T, Sub(open) answer(CType(open, T)), action)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action, answers the message box it shows with result and returns the box's message
+    ''' (Nothing when no box was shown).
+    ''' </summary>
+    Friend Function AnswerMessage(ByVal result As DialogResult, ByVal action As Action) As String
+        Dim message As String = Nothing
+        WhenOpen(Function(open) open.GetType.Name = "MessageBoxForm",
+                 Sub(box)
+                     message = CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                     box.DialogResult = result
+                 End Sub, action)
+        Return message
+    End Function
 
 End Module
