@@ -5,6 +5,10 @@
 stubs=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 dotnet build -nologo -v q "$stubs/ServiceProcess" -o "$stubs/bin" >/dev/null || return 1
 dotnet build -nologo -v q "$stubs/sc" -o "$stubs/bin" >/dev/null || return 1
+# The program runs "<system folder>\sc.exe"; under Mono the system folder is "" and Process.Start
+# looks for a file named "\sc.exe" on PATH.
+chmod +x "$stubs/bin/sc.exe"
+ln -sf sc.exe "$stubs/bin/\\sc.exe"
 export MONO_PATH="$stubs/bin${MONO_PATH:+:$MONO_PATH}"
 export PATH="$stubs/bin:$PATH"
 export MONO_IOMAP=all

@@ -5,8 +5,9 @@ Imports OPCR_Manager
 
 ''' <summary>
 ''' Base of the tests that run the program behind the licence check: FormMain as the program
-''' joins it (My.Forms.FormMain), on the tests' own database. The machine-wide global settings
-''' and the stand-in service's state are put back as they were found.
+''' joins it (My.Forms.FormMain), on the tests' own database, from the default global settings.
+''' The machine-wide global settings and the stand-in service's state are put back as they were
+''' found.
 ''' </summary>
 Public MustInherit Class ProgramTest
     Implements IDisposable
@@ -18,6 +19,7 @@ Public MustInherit Class ProgramTest
     Protected Sub New()
         settingsBackup = If(File.Exists(SettingsFile), File.ReadAllBytes(SettingsFile), Nothing)
         serviceBackup = File.ReadAllBytes(ServiceStateFile)
+        File.Delete(SettingsFile)
         ReloadGlobalSettings()
         OPCR_Manager.My.Settings.Reset()
         TestDatabase.Clear()
@@ -69,6 +71,11 @@ Public MustInherit Class ProgramTest
     ''' <summary>Raises a grid event as a click of the user does (e.g. "OnCellClick").</summary>
     Protected Shared Sub RaiseGridEvent(ByVal grid As DataGridView, ByVal onEvent As String, ByVal column As Integer, ByVal row As Integer)
         GetType(DataGridView).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    ''' <summary>Opens the tray icon's menu as a right click does.</summary>
+    Protected Shared Sub OpenTrayMenu(ByVal main As FormMain)
+        main.ApplicationContextMenu.Show(New Point(900, 700))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
