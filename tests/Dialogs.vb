@@ -5,14 +5,21 @@ Friend Module Dialogs
 
     ''' <summary>
     ''' Runs action; the first visible window that matches and opens meanwhile is handed to answer.
+    ''' A failure in answer closes that window and is thrown once action has returned.
     ''' </summary>
     Private Sub WhenOpen(ByVal match As Func(Of Form, Boolean), ByVal answer As Action(Of Form), ByVal action As Action)
+        Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Visible AndAlso match(open) Then
                                            timer.Stop()
-                                           answer(open)
+                                           Try
+                                               answer(open)
+                                           Catch ex As Exception
+                                               failure = ex
+                                               open.Close()
+                                           End Try
                                            Exit For
                                        End If
                                    Next
@@ -23,6 +30,7 @@ Friend Module Dialogs
         Finally
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw New Xunit.Sdk.XunitException("In the dialog: " & failure.Message, failure)
     End Sub
 
     Friend Sub Answer(Of T As Form)(ByVal answer As Action(Of T), ByVal action As Action)

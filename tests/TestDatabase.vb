@@ -7,10 +7,20 @@ Imports System.Data.Common
 ''' </summary>
 Friend Module TestDatabase
 
+    ''' <summary>The tests' second database, standing for a shared remote one.</summary>
+    Friend Const REMOTE_DATABASE As String = "opcr_test_remote"
+
+    ''' <summary>Where Execute goes: the tests' database, or REMOTE_DATABASE when set.</summary>
+    Friend Database As String
+
     Private Function Open() As DbConnection
         Dim setting As ConnectionStringSettings = ConfigurationManager.ConnectionStrings("OPCR_Manager.My.MySettings.DatabaseConnectionString")
-        Dim connection As DbConnection = DbProviderFactories.GetFactory(setting.ProviderName).CreateConnection()
-        connection.ConnectionString = setting.ConnectionString
+        Dim factory As DbProviderFactory = DbProviderFactories.GetFactory(setting.ProviderName)
+        Dim builder As DbConnectionStringBuilder = factory.CreateConnectionStringBuilder()
+        builder.ConnectionString = setting.ConnectionString
+        If Database IsNot Nothing Then builder("Database") = Database
+        Dim connection As DbConnection = factory.CreateConnection()
+        connection.ConnectionString = builder.ConnectionString
         connection.Open()
         Return connection
     End Function

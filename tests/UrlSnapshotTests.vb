@@ -1,5 +1,6 @@
 Imports OPCR_Manager
 
+''' <summary>J9: the snapshot link dialog, opened from the device dialog.</summary>
 Public Class UrlSnapshotTests
 
     <Fact>
@@ -12,21 +13,33 @@ Public Class UrlSnapshotTests
         Assert.False(CheckUrlHttp("http://"))
     End Sub
 
+    ''' <summary>Types link in the snapshot dialog and presses OK as a user does.</summary>
+    Private Shared Sub TypeLink(ByVal popup As FormUrlSnapshot, ByVal link As String)
+        popup.TxbUrl.Text = link
+        popup.TxbUrl.Focus()
+        popup.BtnOk.Focus()
+        popup.BtnOk.PerformClick()
+    End Sub
+
     <Fact>
-    Public Sub SnapshotLinkFromTheDeviceDialogGetsSchemeAndEncodedSpaces()
-        Dim device As New FormDevice
-        device.Show()
-        Dialogs.Answer(Of FormUrlSnapshot)(Sub(popup)
-                                               popup.TxbUrl.Text = "camera.local/snap shot.jpg"
-                                               popup.TxbUrl.Focus()
-                                               popup.BtnOk.Focus()
-                                               popup.BtnOk.PerformClick()
-                                               Console.WriteLine("after click: " & popup.TxbUrl.Text & " " & popup.PnlMessage.Visible & " " & popup.DialogResult.ToString)
-                                           End Sub, Sub()
-                                                                          device.BtnSnapshot.PerformClick()
-                                                                          Console.WriteLine("returned")
-                                                                      End Sub)
-        Assert.Equal("http://camera.local/snap%20shot.jpg", device.BtnSnapshot.Text)
+    Public Sub LinkGetsSchemeAndEncodedSpacesInvalidShowsTheHintEmptyClears()
+        Using device As New FormDevice
+            device.Show()
+            Dialogs.Answer(Of FormUrlSnapshot)(Sub(popup) TypeLink(popup, "camera.local/snap shot.jpg"), Sub() device.BtnSnapshot.PerformClick())
+            Assert.Equal("http://camera.local/snap%20shot.jpg", device.BtnSnapshot.Text)
+
+            Dialogs.Answer(Of FormUrlSnapshot)(Sub(popup)
+                                                   Assert.Equal("http://camera.local/snap%20shot.jpg", popup.TxbUrl.Text)
+                                                   TypeLink(popup, "http://camera local:80:90")
+                                                   Assert.True(popup.PnlMessage.Visible)
+                                                   Assert.True(popup.Visible)
+                                                   popup.BtnCancel.PerformClick()
+                                               End Sub, Sub() device.BtnSnapshot.PerformClick())
+            Assert.Equal("http://camera.local/snap%20shot.jpg", device.BtnSnapshot.Text)
+
+            Dialogs.Answer(Of FormUrlSnapshot)(Sub(popup) TypeLink(popup, String.Empty), Sub() device.BtnSnapshot.PerformClick())
+            Assert.Equal("NESSUNA...", device.BtnSnapshot.Text)
+        End Using
     End Sub
 
 End Class

@@ -3,5 +3,5 @@
 # stubs/ and the tests' own database.
 cd "$(dirname "$0")/.." || exit 1
 export EVENTLOG_DIR="$PWD/tests/bin/eventlog"
-source stubs/env.sh opcr_test || exit 1
+source stubs/env.sh opcr_test opcr_test_remote || exit 1
 dotnet test tests "$@"
