@@ -24,7 +24,7 @@ Public Class TranslationManager
     Public Sub Initialize()
         List.Clear()
         List.Add(New Language With {.Id = 0, .Name = "Italiano"})
-        Dim folder As String = Path.Combine(Path.GetDirectoryName(GetType(TranslationManager).Assembly.Location), "Languages")
+        Dim folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Languages")
         If Directory.Exists(folder) Then
             For Each file As String In Directory.GetFiles(folder, "*.txt").OrderBy(Function(f) f)
                 Dim item As New Language With {.Id = List.Count, .Name = Path.GetFileNameWithoutExtension(file)}

@@ -78,6 +78,14 @@ Public MustInherit Class ProgramTest
         main.ApplicationContextMenu.Show(New Point(900, 700))
     End Sub
 
+    ''' <summary>
+    ''' Clicks a menu item as the mouse does, so that its menu raises ItemClicked (Mono's
+    ''' PerformClick raises only the item's Click).
+    ''' </summary>
+    Protected Shared Sub ClickMenuItem(ByVal item As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.Owner, {New ToolStripItemClickedEventArgs(item)})
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             open.Dispose()
