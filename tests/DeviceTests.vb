@@ -32,6 +32,18 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub UnreachableDatabaseIsReportedAndTheProgramRuns()
+        OPCR_Manager.My.GlobalSettings.RemoteDatabaseEnabled = True
+        OPCR_Manager.My.GlobalSettings.RemoteDatabaseServer = "localhost"
+        OPCR_Manager.My.GlobalSettings.RemoteDatabaseName = "opcr_missing"
+        Dim main As FormMain = Nothing
+        Dim question As String = Dialogs.AnswerMessage(DialogResult.No, Sub() main = OpenMain())
+        Assert.Contains("Impossibile accedere al database.", question)
+        Assert.True(main.Visible)
+        Assert.Equal(" Lista vuota ", main.LblNumRecords.Text)
+    End Sub
+
+    <Fact>
     Public Sub AddInsertsTheDeviceAndPlayRightAfterUpdatesThatRow()
         TestDatabase.AddDevice("Bilancia 1", "192.168.1.100", STATUS.OFF)
         Dim main As FormMain = OpenMain()

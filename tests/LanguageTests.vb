@@ -19,8 +19,8 @@ Public Class LanguageTests
         Assert.Equal({"Scale", "Address", "Status"}, {main.ColumnName.HeaderText, main.ColumnIP.HeaderText, main.ColumnStatus.HeaderText})
         Assert.Equal({"Exit...", " Empty list "}, {main.ContextMenuExit.Text, main.LblNumRecords.Text})
         Assert.Equal("Next", main.ToolTip.GetToolTip(main.BtnNext))
-        Using device As New FormDevice, settings As New FormSettings, snapshot As New FormUrlSnapshot
-            Assert.Equal({"Description:", "Cancel", "Storage settings", "Snapshots"}, {device.Label1.Text, device.BtnCancel.Text, settings.Text, snapshot.LblTitle.Text})
+        Using device As New FormDevice, settings As New FormSettings, snapshot As New FormUrlSnapshot, about As New FormAbout
+            Assert.Equal({"Description:", "Cancel", "Storage settings", "Snapshots", "About Ixdezo PC Recorder"}, {device.Label1.Text, device.BtnCancel.Text, settings.Text, snapshot.LblTitle.Text, about.Text})
         End Using
 
         OpenTrayMenu(main)

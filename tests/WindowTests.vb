@@ -17,12 +17,15 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub CloseButtonAndMenuHideAndShowTheForm()
+    Public Sub CloseButtonHidesTrayClickAndMenuShowTheForm()
         Dim main As FormMain = OpenMain()
         Dim shown As Point = main.Location
         main.BtnClose.PerformClick()
         Assert.NotEqual(shown, main.Location)
         Assert.Equal("L'applicazione resterà comunque attiva e connessa ai dispositivi selezionati.", main.IconBar.BalloonTipText)
+        GetType(NotifyIcon).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.IconBar, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Assert.Equal(shown, main.Location)
+        main.BtnClose.PerformClick()
         OpenTrayMenu(main)
         Assert.Equal("Mostra interfaccia", main.ContextMenuShowForm.Text)
         main.ContextMenuShowForm.PerformClick()
