@@ -30,12 +30,19 @@ Public Class StatusTests
     Public Sub ErrorBalloonAfter120TicksOfTroubleOnlyWhileHidden()
         Dim active As Integer = TestDatabase.AddDevice("Bilancia 1", "192.168.1.100", STATUS.OPERATIVE)
         Dim main As FormMain = OpenMain()
+        Dim ticks As Integer = 0
+        AddHandler main.TimerApplication.Tick, Sub() ticks += 1
         main.TimerApplication.Interval = 1
-        Pump(4000)
+        Do While ticks < 130
+            Pump(50)
+        Loop
         Assert.NotEqual(GetErrorMessage(), main.IconBar.BalloonTipText)
         main.BtnClose.PerformClick()
         Assert.Equal("L'applicazione resterà comunque attiva e connessa ai dispositivi selezionati.", main.IconBar.BalloonTipText)
-        Pump(4000)
+        ticks = 0
+        Do While ticks <= 300 AndAlso main.IconBar.BalloonTipText <> GetErrorMessage()
+            Pump(50)
+        Loop
         Assert.Equal(GetErrorMessage(), main.IconBar.BalloonTipText)
     End Sub
 
