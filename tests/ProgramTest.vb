@@ -27,7 +27,7 @@ Public MustInherit Class ProgramTest
 
     Protected Shared ReadOnly Property SettingsFile As String
         Get
-            Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "OPCR", "GlobalSettings.xml")
+            Return GlobalSettingsManager.FilePath
         End Get
     End Property
 

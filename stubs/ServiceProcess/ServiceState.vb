@@ -23,6 +23,16 @@ Namespace System.ServiceProcess
         Friend Sub Write(ByVal serviceName As String, ByVal key As String, ByVal value As String)
             Dim status As String = If(key = "Status", value, Read(serviceName, "Status"))
             Dim startMode As String = If(key = "StartMode", value, Read(serviceName, "StartMode"))
+            Store(serviceName, status, startMode)
+        End Sub
+
+        ''' <summary>Installs the service: Stopped, start mode demand.</summary>
+        Friend Sub Create(ByVal serviceName As String)
+            Directory.CreateDirectory(Path.GetDirectoryName(StateFile(serviceName)))
+            Store(serviceName, "Stopped", "demand")
+        End Sub
+
+        Private Sub Store(ByVal serviceName As String, ByVal status As String, ByVal startMode As String)
             File.WriteAllLines(StateFile(serviceName), {"Status=" & status, "StartMode=" & startMode})
         End Sub
 

@@ -10,8 +10,7 @@ Module Program
                 Console.WriteLine("[SC] CreateService FAILED 1073: The specified service already exists.")
                 Return 1073
             End If
-            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(ServiceState.StateFile(args(1))))
-            IO.File.WriteAllLines(ServiceState.StateFile(args(1)), {"Status=Stopped", "StartMode=demand"})
+            ServiceState.Create(args(1))
             Console.WriteLine("[SC] CreateService SUCCESS")
             Return 0
         End If
