@@ -15,7 +15,8 @@ export MONO_IOMAP=all
 export MONO_EVENTLOG_TYPE="local:${EVENTLOG_DIR:-$stubs/../eventlog}"
 mono "$stubs/bin/sc.exe" create "OPCR Service" >/dev/null || true
 "$stubs/postgres/setup.sh" "$@" || return 1
+# -noreset: a run that starts just after another one ends still finds the server ready.
 if [ -z "$DISPLAY" ]; then
     export DISPLAY=:99
-    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
+    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 -noreset >/dev/null 2>&1 & sleep 2; }
 fi

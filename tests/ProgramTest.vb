@@ -21,8 +21,21 @@ Public MustInherit Class ProgramTest
         serviceBackup = File.ReadAllBytes(ServiceStateFile)
         File.Delete(SettingsFile)
         ReloadGlobalSettings()
+        UseTheTestsConfiguration()
         OPCR_Manager.My.Settings.Reset()
         TestDatabase.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's settings provider reads the user settings under the entry assembly's .config, as
+    ''' the program's own App.config; the test host has no entry assembly, so the provider is
+    ''' pointed at the tests' App.config, which holds the same settings configuration.
+    ''' </summary>
+    Private Shared Sub UseTheTestsConfiguration()
+        Const flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim provider As Object = GetType(Configuration.LocalFileSettingsProvider).GetField("impl", flags).GetValue(OPCR_Manager.My.Settings.Providers.Cast(Of Configuration.SettingsProvider).Single())
+        provider.GetType().GetMethod("CreateExeMap", flags).Invoke(provider, Nothing)
+        CType(provider.GetType().GetField("exeMapCurrent", flags).GetValue(provider), Configuration.ExeConfigurationFileMap).ExeConfigFilename = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
     End Sub
 
     Protected Shared ReadOnly Property SettingsFile As String

@@ -12,6 +12,7 @@ Public Class StartupTests
         GetType(WindowsFormsApplicationBase).GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application, {New StartupEventArgs(New ReadOnlyCollection(Of String)({}))})
         Dim activation As SoftwareActivation = TryCast(GetType(WindowsFormsApplicationBase).GetProperty("MainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(application), SoftwareActivation)
         Assert.NotNull(activation)
+        OPCR_Manager.My.Settings.Reload()
         Assert.False(OPCR_Manager.My.Settings.NewVersion)
         activation.Show()
         activation.TxbCode.Text = "ABCD-1234-EFGH"
