@@ -28,9 +28,8 @@ Public Class FormDevice
         End Get
         Set(ByVal value As String)
             ' Empty values and values containing a comma are ignored. Four numeric parts of at
-            ' most 255 select IP mode. Any other value with at least one dot selects DNS mode. A
-            ' four-part value that fails the numeric check leaves every field and startDeviceIP
-            ' unchanged.
+            ' most 255 select IP mode. Any other value with at least one dot, a four-part DNS name
+            ' included, selects DNS mode.
             If value <> String.Empty And value.Contains(",") = False Then
                 Dim values() As String = value.Split(".")
                 If values.Length = 4 Then
@@ -47,11 +46,14 @@ Public Class FormDevice
                         TxbIP2.Text = CInt(values(1)).ToString
                         TxbIP3.Text = CInt(values(2)).ToString
                         TxbIP4.Text = CInt(values(3)).ToString
-                        ' startDeviceIP is only updated when the value is accepted. The duplicate
-                        ' check uses it to recognise an unchanged address.
+                        ' The duplicate check uses startDeviceIP to recognise an unchanged address.
                         startDeviceIP = value
                         RdbDNS.Checked = False
                         TxbDNS.Text = String.Empty
+                    Else
+                        RdbDNS.Checked = True
+                        TxbDNS.Text = value
+                        startDeviceIP = value
                     End If
                 ElseIf values.Length > 1 Then
                     RdbDNS.Checked = True
@@ -68,7 +70,7 @@ Public Class FormDevice
         'Verifica se la descrizione è stata già digitata
         Dim VoidNameInt As Integer = 0         'Inizializza la variabile contatore
         Dim VoidIpInt As Integer = 0         'Inizializza la variabile contatore
-        If TxbName.Text = startDeviceName Then VoidNameInt = 1
+        If UCase(TxbName.Text) = UCase(startDeviceName) Then VoidNameInt = 1
         If DeviceIP = startDeviceIP Then VoidIpInt = 1
         'Ricerca il nome e l'indirizzo negli elementi già presenti in FormMain
         Dim NameInt As Integer = 0         'Inizializza la variabile contatore
@@ -266,6 +268,7 @@ Public Class FormDevice
                 BtnSnapshot.Text = TXT_NOCAMERA
             End If
         End If
+        popup.Dispose()
     End Sub
 
 End Class

@@ -274,7 +274,7 @@ Public Class FormMain
         Select Case True
             Case filter.Replace(" ", String.Empty) = String.Empty
                 Exit Sub
-            Case IsNumeric(filter) And Not filter.Contains(".") And Not filter.Contains(",") AndAlso CInt(filter) > 0 AndAlso CInt(filter) <= DataGridDevices.RowCount
+            Case IsNumeric(filter) And Not filter.Contains(".") And Not filter.Contains(",") AndAlso CDbl(filter) > 0 AndAlso CDbl(filter) <= DataGridDevices.RowCount
                 DataGridDevices.CurrentCell = DataGridDevices.Item(ColumnName.Index, CInt(filter) - 1)
             Case VerifyIP(filter)
                 ' Every row is visited, so if several rows carry the address the last one stays
@@ -1150,6 +1150,7 @@ Public Class FormMain
 
         Dim sc As System.Diagnostics.Process = System.Diagnostics.Process.Start(processStartInfo)
         sc.WaitForExit()
+        sc.Dispose()
     End Sub
 
     ''' <summary>

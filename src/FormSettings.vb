@@ -148,6 +148,7 @@ Public Class FormSettings
         If fbd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             TxbExportDirectory.Text = fbd.SelectedPath
         End If
+        fbd.Dispose()
     End Sub
     Private Sub FormSettings_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         PnlRemoteDatabase.Visible = False

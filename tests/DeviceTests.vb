@@ -145,10 +145,10 @@ Public Class DeviceTests
         device.DeviceIP = "010.0.0.255"
         Assert.False(device.RdbDNS.Checked)
         Assert.Equal("10.0.0.255", device.DeviceIP)
-        device.DeviceIP = "10.0.0.256"
-        Assert.Equal("10.0.0.255", device.DeviceIP)
-        device.DeviceIP = "pesa.example"
+        device.DeviceIP = "cam.plant.example.com"
         Assert.True(device.RdbDNS.Checked)
+        Assert.Equal("cam.plant.example.com", device.DeviceIP)
+        device.DeviceIP = "pesa.example"
         Assert.Equal("pesa.example", device.DeviceIP)
         device.DeviceIP = "pesa"
         Assert.Equal("pesa.example", device.DeviceIP)
