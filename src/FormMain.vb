@@ -1,5 +1,4 @@
 Imports System.ServiceProcess
-Imports System.Environment
 
 ''' <summary>
 ''' Borderless tray form for this workstation's devices. A timer refreshes their live connection
@@ -87,7 +86,6 @@ Public Class FormMain
         ColumnUm.HeaderText = tr("UM")
         ColumnUm.ToolTipText = tr("Unità di misura")
         BtnConfirmDelete.Text = tr("Conferma")
-        ContextMenuShowForm.Text = tr("Mostra interfaccia")
         ContextMenuShowForm.Text = tr("Nascondi interfaccia")
         ContextMenuLanguage.Text = tr("Imposta lingua")
         ContextMenuEnableMessages.Text = tr("Consenti notifiche")
@@ -166,7 +164,7 @@ Public Class FormMain
         'components initialization
         InitializeComponents()
 
-        'load export impostazioni from globalSettings
+        'load export settings from globalSettings
         ExportToFile.LoadExportSettings()
 
     End Sub
@@ -436,7 +434,7 @@ Public Class FormMain
         rowData(0) = 1 : rowData(1) = "KG"
         unitMeasureLists.Tables("UM").Rows.Add(rowData)
         'set the data grid combobox column data source
-        With CType(DataGridDevices.Columns(ColumnUm.Index), DataGridViewComboBoxColumn)
+        With ColumnUm
             .DataSource = unitMeasureLists.Tables("UM")
             .DisplayMember = "UNIT_MEASURE"
             .ValueMember = "ID"
@@ -483,20 +481,20 @@ Public Class FormMain
     ''' </summary>
     Private Sub ShowForm()
 
-        'efect vectors
-        Dim efectPunti(1) As Double
+        'effect vectors
+        Dim stepMove(1) As Double
         Dim formPosition As Point = Me.Location
         Dim formDimension As Size = New Size(showedLocation.X - formPosition.X, showedLocation.Y - formPosition.Y)
-        efectPunti(0) = formDimension.Width / 20
-        efectPunti(1) = formDimension.Height / 20
+        stepMove(0) = formDimension.Width / 20
+        stepMove(1) = formDimension.Height / 20
 
         'position update
         Dim leftSum As Double = Me.Left
         Dim topSum As Double = Me.Top
-        For efectoNumero As Integer = 1 To 20
-            Me.Opacity = efectoNumero * 0.035 + 0.3
-            leftSum += efectPunti(0)
-            topSum += efectPunti(1)
+        For stepNumber As Integer = 1 To 20
+            Me.Opacity = stepNumber * 0.035 + 0.3
+            leftSum += stepMove(0)
+            topSum += stepMove(1)
             Me.Left = leftSum
             Me.Top = topSum
             ' Sleeping blocks message processing, so Refresh forces each frame to paint.
@@ -519,20 +517,20 @@ Public Class FormMain
         'disable the form main control
         TlpMain.Visible = False
 
-        'efect vectors
-        Dim efectPunti(1) As Double
+        'effect vectors
+        Dim stepMove(1) As Double
         Dim formPosition As Point = Me.Location
         Dim formDimension As Size = New Size(hiddenLocation.X - formPosition.X, hiddenLocation.Y - formPosition.Y)
-        efectPunti(0) = formDimension.Width / 20
-        efectPunti(1) = formDimension.Height / 20
+        stepMove(0) = formDimension.Width / 20
+        stepMove(1) = formDimension.Height / 20
 
         'position update
         Dim leftSum As Double = Me.Left
         Dim topSum As Double = Me.Top
-        For efectoNumero As Integer = 1 To 20
-            Me.Opacity = (20 - efectoNumero) * 0.035 + 0.3
-            leftSum += efectPunti(0)
-            topSum += efectPunti(1)
+        For stepNumber As Integer = 1 To 20
+            Me.Opacity = (20 - stepNumber) * 0.035 + 0.3
+            leftSum += stepMove(0)
+            topSum += stepMove(1)
             ' Each step is 1/20 of the signed distance, summed in Doubles and rounded when
             ' assigned. The form therefore lands exactly on hiddenLocation, and every
             ' Location.Equals(hiddenLocation) check depends on that.
@@ -576,7 +574,7 @@ Public Class FormMain
                 deviceStatus = DeviceRow("Status")
 
                 'find connection status in ConnectionsDataSet
-                connectionStatus = 0
+                connectionStatus = DISCONNECTED
                 Try
                     'find connection status in ConnectionsDataSet
                     Dim conIndex As Integer = ConnectionsBindingSource.Find("Device", DeviceRow("ID"))
@@ -585,7 +583,7 @@ Public Class FormMain
                         connectionStatus = conRow("Status")
                     End If
                 Catch
-                    'stop the code exucution and keep the connectionStatus unchanged
+                    'stop the code execution and keep the connectionStatus unchanged
                 End Try
 
                 'read data grid view default color values
@@ -594,19 +592,19 @@ Public Class FormMain
 
                 'get the image and the text for the status column
                 Select Case deviceStatus
-                    Case 0  'device disabled by user
+                    Case STATUS.OFF  'device disabled by user
                         cellStatusImage = My.Resources.BtnStop
                         cellStatusText = tr("Disattivato") & "..."
-                    Case 1  'device in pause
+                    Case STATUS.PAUSE  'device in pause
                         cellStatusImage = My.Resources.BtnPause
                         cellStatusText = tr("Pausa") & "..."
-                    Case 2  'device active
+                    Case STATUS.OPERATIVE  'device active
                         cellStatusImage = My.Resources.BtnPlay
                         cellStatusText = tr("Attivo") & "..."
                 End Select
 
                 'add communication status notifies to the status string and update communication error check vector
-                If deviceStatus <> DISCONNECTED Then
+                If deviceStatus <> STATUS.OFF Then
                     Select Case connectionStatus
                         Case ONE_RETRY, GETTING
                             cellStatusText = cellStatusText & "  " & tr("Comunicazione in corso") & "..."
@@ -1176,7 +1174,7 @@ Public Class FormMain
         frm.TxbUser.Text = remoteDatabaseUser
         frm.TxbPassword.Text = remoteDatabasePassword
 
-        'load export allo file settings
+        'load export to file settings
         frm.CmbCurrentSeparator.SelectedIndex = My.GlobalSettings.CurrentSeparator
         frm.ChbExportToFile.Checked = My.GlobalSettings.ExportToFile
         frm.TxbExportDirectory.Text = My.GlobalSettings.ExportDirectory
@@ -1210,8 +1208,7 @@ Public Class FormMain
         My.GlobalSettings.RemoteDatabaseUser = frm.TxbUser.Text
         My.GlobalSettings.RemoteDatabasePassword = frm.TxbPassword.Text
 
-        'save export allo file settings
-        My.GlobalSettings.CurrentSeparator = frm.CmbCurrentSeparator.SelectedIndex
+        'save export to file settings
         My.GlobalSettings.CurrentSeparator = frm.CmbCurrentSeparator.SelectedIndex
         My.GlobalSettings.ExportToFile = frm.ChbExportToFile.Checked
         My.GlobalSettings.ExportDirectory = frm.TxbExportDirectory.Text
@@ -1227,7 +1224,7 @@ Public Class FormMain
         My.GlobalSettings.Save()
         ExportToFile.LoadExportSettings()
 
-        'restart dialogo
+        'restart dialog
         If (frm.ChbRemoteDatabase.Checked <> remoteDatabaseEnabled Or _
             frm.CmbServer.Text <> remoteDatabaseServer Or _
             frm.TxbDatabase.Text <> remoteDatabaseName Or _
