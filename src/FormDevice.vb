@@ -1,7 +1,3 @@
-Imports System.Math
-Imports System.Windows.Forms.AnchorStyles
-Imports System.Drawing.ContentAlignment
-
 Public Class FormDevice
     Private startLocation As Point
     Private startDeviceName As String
@@ -35,7 +31,6 @@ Public Class FormDevice
                 If values.Length = 4 Then
                     Dim ValueIsOK As Boolean = True
                     For Each strValue As String In values
-                        strValue = strValue.Replace(".", "")
                         If Not IsNumeric(strValue) OrElse CInt(strValue) > 255 Then
                             ValueIsOK = False
                             Exit For
@@ -129,7 +124,7 @@ Public Class FormDevice
         InitializeComponent()
 
         ' Aggiungere il codice di inizializzazione dopo la chiamata a InitializeComponent().
-        My.LanguagesProperties.Languages.DebugTranslate(Me)
+        My.Languages.DebugTranslate(Me)
         RdbIP.Text = tr("IP")
         RdbDNS.Text = tr("DNS")
         Label1.Text = tr("Descrizione:")
@@ -144,8 +139,6 @@ Public Class FormDevice
     End Sub
 
     Private Sub FormDevice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        LblTitle.Text = Me.Text
-
         Me.TopMost = My.Settings.TopMost
         ' The form stays invisible until the Shown animation starts, so it does not flash at its
         ' start position.
@@ -184,13 +177,13 @@ Public Class FormDevice
     End Sub
 
     Private Sub TxbIP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxbIP1.KeyDown, TxbIP4.KeyDown, TxbIP3.KeyDown, TxbIP2.KeyDown
-        If (e.KeyValue = 39 Or e.KeyValue = 40) And sender IsNot TxbIP4 Then
+        If (e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down) And sender IsNot TxbIP4 Then
             'Inizializza la TextBox e verifica se è già alla fine della stringa, in tal caso lo sposta alla textbox successiva
             Dim Txb As TextBox = CType(sender, TextBox)
             If Txb.SelectionStart + Txb.SelectionLength >= Txb.TextLength Then
                 Me.SelectNextControl(Txb, True, True, True, True)
             End If
-        ElseIf (e.KeyValue = 37 Or e.KeyValue = 38) And sender IsNot TxbIP1 Then
+        ElseIf (e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up) And sender IsNot TxbIP1 Then
             Dim Txb As TextBox = CType(sender, TextBox)
             If Txb.SelectionStart <= 0 Then
                 Me.SelectNextControl(Txb, False, True, True, True)
