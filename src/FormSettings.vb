@@ -63,7 +63,7 @@ Public Class FormSettings
         Me.Cursor = Cursors.WaitCursor
         ' The snapshot row is hidden during the slide and then restored to whatever visibility it
         ' had when Shown started.
-        Dim check As Boolean = TlpSnapshots.Visible
+        Dim snapshotsVisible As Boolean = TlpSnapshots.Visible
         TlpSnapshots.Visible = False
         Label5.Visible = False
         ChbExportToFile.Visible = False
@@ -100,8 +100,8 @@ Public Class FormSettings
         ' If server enumeration fails, the list stays empty and the dialog still opens.
         Try
             Me.CmbServer.Items.Clear()
-            Dim DatabaseManager As New DatabaseManager
-            Dim servers() As String = DatabaseManager.SQLServerList()
+            Dim dbManager As New DatabaseManager
+            Dim servers() As String = dbManager.SQLServerList()
             For Each server As String In servers
                 Me.CmbServer.Items.Add(server)
             Next
@@ -111,7 +111,7 @@ Public Class FormSettings
         Label5.Visible = True
         ChbExportToFile.Visible = True
         CmbCurrentSeparator.Visible = True
-        TlpSnapshots.Visible = check
+        TlpSnapshots.Visible = snapshotsVisible
         ' The panels follow the current checkbox state, which may already be set before the form
         ' is shown.
         If ChbRemoteDatabase.Checked = True Then
