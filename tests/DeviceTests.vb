@@ -1,6 +1,6 @@
 Imports OPCR_Manager
 
-''' <summary>J2, J4-J8: the device list of this workstation and its edits, through FormMain.</summary>
+''' <summary>The device list of this workstation and its edits, through FormMain.</summary>
 Public Class DeviceTests
     Inherits ProgramTest
 

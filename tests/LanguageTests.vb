@@ -1,6 +1,6 @@
 Imports OPCR_Manager
 
-''' <summary>J11: the language menu and the translation rules it rests on.</summary>
+''' <summary>The language menu and the translation rules it rests on.</summary>
 Public Class LanguageTests
     Inherits ProgramTest
 

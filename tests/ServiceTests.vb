@@ -2,7 +2,7 @@ Imports System.IO
 Imports OPCR_Manager
 Imports System.ServiceProcess
 
-''' <summary>J13, J14, J16: the recording service, its start mode and the exit.</summary>
+''' <summary>The recording service, its start mode and the exit.</summary>
 Public Class ServiceTests
     Inherits ProgramTest
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports OPCR_Manager
 
-''' <summary>J10: the storage settings dialog and the global settings file.</summary>
+''' <summary>The storage settings dialog and the global settings file.</summary>
 Public Class SettingsTests
     Inherits ProgramTest
 

@@ -2,7 +2,7 @@ Imports System.Collections.ObjectModel
 Imports Microsoft.VisualBasic.ApplicationServices
 Imports OPCR_Manager
 
-''' <summary>J1: the start path of the program and its licence check.</summary>
+''' <summary>The start path of the program and its licence check.</summary>
 Public Class StartupTests
     Inherits ProgramTest
 

@@ -1,6 +1,6 @@
 Imports OPCR_Manager
 
-''' <summary>J3: live status from the Connections rows the recording service writes.</summary>
+''' <summary>Live status from the Connections rows the recording service writes.</summary>
 Public Class StatusTests
     Inherits ProgramTest
 

@@ -1,6 +1,6 @@
 Imports OPCR_Manager
 
-''' <summary>J9: the snapshot link dialog, opened from the device dialog.</summary>
+''' <summary>The snapshot link dialog, opened from the device dialog.</summary>
 Public Class UrlSnapshotTests
 
     <Fact>

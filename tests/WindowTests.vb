@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
 Imports Microsoft.VisualBasic.Devices
 Imports OPCR_Manager
 
-''' <summary>J12, J15, J17, J18: tray and window, About, network loss and unhandled errors.</summary>
+''' <summary>Tray and window, About, network loss and unhandled errors.</summary>
 Public Class WindowTests
     Inherits ProgramTest
 
