@@ -4,8 +4,9 @@ Imports OPCR_Manager
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Base of the tests that run the program behind the licence check: FormMain as the program
-''' joins it (My.Forms.FormMain), on the tests' own database, from the default global settings.
+''' Base of the tests that run the program's forms behind the licence check, on the program's
+''' user settings configuration: FormMain as the program joins it (My.Forms.FormMain), on the
+''' tests' own database, from the default global settings.
 ''' The machine-wide global settings and the stand-in service's state are put back as they were
 ''' found.
 ''' </summary>

@@ -2,6 +2,7 @@ Imports OPCR_Manager
 
 ''' <summary>The snapshot link dialog, opened from the device dialog.</summary>
 Public Class UrlSnapshotTests
+    Inherits ProgramTest
 
     <Fact>
     Public Sub CheckUrlHttpAcceptsOnlyWellFormedHttpLinks()
