@@ -28,28 +28,24 @@ Public Class FormDevice
             ' included, selects DNS mode.
             If value <> String.Empty And value.Contains(",") = False Then
                 Dim values() As String = value.Split(".")
-                If values.Length = 4 Then
-                    Dim ValueIsOK As Boolean = True
+                Dim ValueIsOK As Boolean = values.Length = 4
+                If ValueIsOK Then
                     For Each strValue As String In values
                         If Not IsNumeric(strValue) OrElse CInt(strValue) > 255 Then
                             ValueIsOK = False
                             Exit For
                         End If
                     Next
-                    If ValueIsOK Then
-                        TxbIP1.Text = CInt(values(0)).ToString
-                        TxbIP2.Text = CInt(values(1)).ToString
-                        TxbIP3.Text = CInt(values(2)).ToString
-                        TxbIP4.Text = CInt(values(3)).ToString
-                        ' The duplicate check uses startDeviceIP to recognise an unchanged address.
-                        startDeviceIP = value
-                        RdbDNS.Checked = False
-                        TxbDNS.Text = String.Empty
-                    Else
-                        RdbDNS.Checked = True
-                        TxbDNS.Text = value
-                        startDeviceIP = value
-                    End If
+                End If
+                If ValueIsOK Then
+                    TxbIP1.Text = CInt(values(0)).ToString
+                    TxbIP2.Text = CInt(values(1)).ToString
+                    TxbIP3.Text = CInt(values(2)).ToString
+                    TxbIP4.Text = CInt(values(3)).ToString
+                    ' The duplicate check uses startDeviceIP to recognise an unchanged address.
+                    startDeviceIP = value
+                    RdbDNS.Checked = False
+                    TxbDNS.Text = String.Empty
                 ElseIf values.Length > 1 Then
                     RdbDNS.Checked = True
                     TxbDNS.Text = value
